@@ -478,7 +478,7 @@ Namespace Classes
         Public Shared Function ExistUsuario_ByActiveDirectoryGUID(ByVal ActiveDirectoryUserGUID As String, ByVal PassConnectionString As String) As Boolean
             Try
                 Dim sqlQry As String
-                sqlQry = String.Format("SELECT TOP 1 ID,LOGIN,PASET FROM dbTABPASS WHERE ADUSERGUID='{0}';", SqlText(ActiveDirectoryUserGUID))
+                sqlQry = String.Format("SELECT TOP 1 ID,LOGIN,PASET FROM dbTABPASS WHERE ADUSERGUID='{0}';", SqlText(Codifica_(ActiveDirectoryUserGUID.ToUpper())))
                 Dim dtPass As DataTable = SqlHelper.ExecuteDatatable(sqlQry, PassConnectionString)
                 If dtPass IsNot Nothing Then
                     If dtPass.Rows.Count > 0 Then
