@@ -1,7 +1,6 @@
 ' Part of a stand-in for SQL Server (not a real SQL Server client): an ADO.NET provider that hands
 ' the project's T-SQL to SQLite through Mono.Data.Sqlite. Registered in a program's App.config under
 ' the invariant name "SqlServerStandIn".
-Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' The provider's factory; DbProviderFactories reads its Instance field.
@@ -18,15 +17,7 @@ Public Class SqlStandInFactory
         Return New SqlStandInConnection
     End Function
 
-    Public Overrides Function CreateCommand() As DbCommand
-        Return New SqlStandInCommand
-    End Function
-
     Public Overrides Function CreateDataAdapter() As DbDataAdapter
         Return New SqlStandInDataAdapter
-    End Function
-
-    Public Overrides Function CreateParameter() As DbParameter
-        Return New SqliteParameter
     End Function
 End Class
