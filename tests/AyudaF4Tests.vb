@@ -120,19 +120,8 @@ Public Class AyudaF4Tests
 
     <Fact>
     Public Sub Aceptar_WithNothingSelectedSaysSoAndStaysOpen()
-        Dim Mensajes As New List(Of String)
-        Using Ayuda = Muestra(Funciones.eHelpType.Multiple, Tabla()), Cierre As New Timer With {.Interval = 100}
-            ' Closes the message box that Aceptar shows, noting its caption.
-            AddHandler Cierre.Tick, Sub()
-                                        For Each Abierta In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Ayuda).ToList
-                                            Mensajes.Add(Abierta.Text)
-                                            Abierta.Close()
-                                        Next
-                                    End Sub
-            Cierre.Start()
-            Pulsa(Ayuda, "AceptarSimpleButton")
-
-            Assert.Equal({"Información"}, Mensajes)
+        Using Ayuda = Muestra(Funciones.eHelpType.Multiple, Tabla())
+            Assert.Equal({"Información"}, BaseDePrueba.Mensajes(Sub() Pulsa(Ayuda, "AceptarSimpleButton")))
             Assert.Equal(DialogResult.None, Ayuda.DialogResult)
             Assert.True(Ayuda.Visible)
             Assert.Null(Ayuda.SelectedKeysString)

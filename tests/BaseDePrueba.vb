@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports LORVAVEX.EVRERA.BusinessLayer
 Imports LORVAVEX.EVRERA.Classes
 Imports LORVAVEX.EVRERA.DataAccess
@@ -54,13 +53,11 @@ Public Class BaseDePrueba
 
     ''' <summary>
     ''' Inserts a user through CLS_USUARIO.Insert, in position 2 and group 2 unless told otherwise, with
-    ''' level 5, days 10 to 15, hours 06:00 to 12:00 and Monday alone.
+    ''' level 5, days 10 to 15, hours 06:00 to 12:00, Monday alone and an e-mail address that it uses.
     ''' </summary>
     Public Function NuevoUsuario(ByVal Iniciales As String, Optional ByVal IdJefe As Integer = 0, Optional ByVal Puesto As Integer = 2, Optional ByVal Grupos As Integer() = Nothing) As CLS_USUARIO
-        Dim Usuario As New CLS_USUARIO With {.Iniciales = Iniciales, .Nombre = "Nombre " & Iniciales, .Login = Iniciales.ToLower, .Password = "pw" & Iniciales, .Puesto = Puesto, .IdJefe = IdJefe, .GroupsIds = New List(Of Integer)(If(Grupos, {2}))}
-        For Each Valor In {("m_NIVEL", CObj(5)), ("m_DIAINI", 10), ("m_DIAFIN", 15), ("m_HORAINI", #06:00:00#), ("m_HORAFIN", #12:00:00#), ("m_DIAS", "*")}
-            Campo(Usuario, Valor.Item1) = Valor.Item2
-        Next
+        Dim Usuario As New CLS_USUARIO With {.Iniciales = Iniciales, .Nombre = "Nombre " & Iniciales, .Login = Iniciales.ToLower, .Password = "pw" & Iniciales, .Puesto = Puesto, .IdJefe = IdJefe, .GroupsIds = New List(Of Integer)(If(Grupos, {2})),
+            .Email = Iniciales.ToLower & "@correo", .UseEmail = 1, .Nivel = 5, .DiaIni = 10, .DiaFin = 15, .HoraIni = #06:00:00#, .HoraFin = #12:00:00#, .Dias = "*"}
         Usuario.ID = Usuario.Insert()
         Return Usuario
     End Function
@@ -70,23 +67,22 @@ Public Class BaseDePrueba
     End Function
 
     ''' <summary>
-    ''' A field that CLS_ELEMENTO keeps for its subclasses alone.
+    ''' Runs the action, closing each window that it opens (a message box); gives their captions.
     ''' </summary>
-    Public Shared Property Campo(ByVal Elemento As CLS_ELEMENTO, ByVal Nombre As String) As Object
-        Get
-            Return GetType(CLS_ELEMENTO).GetField(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Elemento)
-        End Get
-        Set(ByVal Value As Object)
-            GetType(CLS_ELEMENTO).GetField(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Elemento, Value)
-        End Set
-    End Property
-
-    ''' <summary>
-    ''' The permissions that a loaded user holds, as "TIPO PERMISO", sorted.
-    ''' </summary>
-    Public Shared Function Permisos(ByVal Usuario As CLS_USUARIO) As String()
-        Dim Tabla = CType(GetType(CLS_PERMISOS).GetField("m_Permisos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Campo(Usuario, "m_PERMISOS")), DataTable)
-        Return Tabla.Rows.Cast(Of DataRow).Select(Function(r) $"{r("TIPO")} {r("PERMISO")}").OrderBy(Function(s) s).ToArray
+    Public Shared Function Mensajes(ByVal Accion As Action) As List(Of String)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Captions As New List(Of String)
+        Using Cierre As New Timer With {.Interval = 100}
+            AddHandler Cierre.Tick, Sub()
+                                        For Each Abierta In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                                            Captions.Add(Abierta.Text)
+                                            Abierta.Close()
+                                        Next
+                                    End Sub
+            Cierre.Start()
+            Accion()
+        End Using
+        Return Captions
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

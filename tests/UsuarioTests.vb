@@ -36,19 +36,22 @@ Public Class UsuarioTests
     End Sub
 
     <Fact>
-    Public Sub Insert_OfALoadedUserCopiesItsOwnPermissionsOfTheSystem()
+    Public Sub Insert_OfALoadedUserCopiesItsOwnPermissionsOfTheConfiguredSystem()
         Base.NuevoUsuario("U1")
-        Dim Copia = CLS_USUARIO.GetUsuaurioByIniciales_("U1")
-        Copia.Iniciales = "U2"
-        Copia.Login = "u2"
+        For Each Caso In {("SIS", "U2", "1 U1"), ("OTRO", "U3", "2 U1 OTRO")}
+            CONFIG.CLAVE_SISTEMA = Caso.Item1
+            Dim Copia = CLS_USUARIO.GetUsuaurioByIniciales_("U1")
+            Copia.Iniciales = Caso.Item2
+            Copia.Login = Caso.Item2.ToLower
 
-        Assert.Equal(2, Copia.Insert())
-        Assert.Equal({"1 U1"}, Base.Consulta("SELECT ID_SISTEMA,PERMISO FROM dbPERMISOS WHERE TIPO='U' AND ID_ELEMENTO=2").Rows.Cast(Of DataRow).Select(Function(r) $"{r(0)} {r(1)}"))
+            Dim Id As Integer = Copia.Insert()
+            Assert.Equal({Caso.Item3}, Base.Consulta("SELECT ID_SISTEMA,PERMISO FROM dbPERMISOS WHERE TIPO='U' AND ID_ELEMENTO=" & Id).Rows.Cast(Of DataRow).Select(Function(r) $"{r(0)} {r(1)}"))
+        Next
     End Sub
 
     <Fact>
     Public Sub Update_StoresFieldsRewritesMembershipsAndSavesPermissions()
-        Base.NuevoUsuario("U1")
+        Base.NuevoUsuario("U1", IdJefe:=9)
         Dim Usuario = CLS_USUARIO.GetUsuaurioByIniciales_("U1")
         Usuario.Nombre = "Otro nombre"
         Usuario.Password = "nueva"
@@ -56,8 +59,8 @@ Public Class UsuarioTests
         DataAccess.SqlHelper.ExecuteNonQuery("DELETE FROM dbPERMISOS WHERE TIPO='U'", Base.Conexion)
 
         Assert.Equal(1, Usuario.Update())
-        Dim Fila = Base.Consulta("SELECT NOMBREPW,PASET FROM dbTABPASS WHERE ID=1").Rows(0)
-        Assert.Equal({"Otro nombre", Funciones.Codifica_("nueva")}, {Fila(0), Fila(1)})
+        Dim Fila = Base.Consulta("SELECT NOMBREPW,PASET,IDJEFE FROM dbTABPASS WHERE ID=1").Rows(0)
+        Assert.Equal({"Otro nombre", Funciones.Codifica_("nueva"), 9}, {Fila(0), Fila(1), Fila(2)})
         Assert.Equal({1}, Base.Consulta("SELECT GROUP_ID FROM dbREL_GROUP_USER WHERE USER_ID=1").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.Equal(1, Base.Consulta("SELECT * FROM dbPERMISOS WHERE TIPO='U' AND ID_ELEMENTO=1 AND ID_SISTEMA=1").Rows.Count)
 
@@ -71,11 +74,12 @@ Public Class UsuarioTests
     End Sub
 
     <Fact>
-    Public Sub Update_OfAUserWhosePermissionsWereNeverLoadedKeepsTheStoredOnes()
+    Public Sub Update_OfAUserBuiltByTheCallerTakesGroupIdAndKeepsTheStoredPermissions()
         Base.NuevoUsuario("U1")
-        Dim Usuario As New CLS_USUARIO With {.ID = 1, .Iniciales = "U1", .Nombre = "N", .Login = "u1", .Password = "p", .Puesto = 2, .GroupsIds = New List(Of Integer) From {2}}
+        Dim Usuario As New CLS_USUARIO With {.ID = 1, .Iniciales = "U1", .Nombre = "N", .Login = "u1", .Password = "p", .Puesto = 2, .GroupId = 1}
 
-        Assert.Equal(0, Usuario.Update())
+        Assert.Empty(BaseDePrueba.Mensajes(Sub() Assert.Equal(0, Usuario.Update())))
+        Assert.Equal({1}, Base.Consulta("SELECT GROUP_ID FROM dbREL_GROUP_USER WHERE USER_ID=1").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.Equal(2, Base.Consulta("SELECT * FROM dbPERMISOS WHERE TIPO='U' AND ID_ELEMENTO=1").Rows.Count)
     End Sub
 
@@ -142,7 +146,7 @@ Public Class UsuarioTests
         U2.Update()
 
         Dim Usuario = CLS_USUARIO.GetUsuaurioByIniciales_("U2")
-        Assert.Equal("2 U2 Nombre U2 u2 pwU2 1 DIR ADMIN 1 1 2", String.Join(" ", Usuario.ID, Usuario.Iniciales, Usuario.Nombre, Usuario.Login, Usuario.Password, Usuario.Puesto, Usuario.PositionCode, Usuario.GroupCode, Usuario.GroupId, String.Join(" ", Usuario.GroupsIds)))
+        Assert.Equal("2 U2 Nombre U2 u2 pwU2 1 DIR ADMIN 1 1 2 u2@correo 1", String.Join(" ", Usuario.ID, Usuario.Iniciales, Usuario.Nombre, Usuario.Login, Usuario.Password, Usuario.Puesto, Usuario.PositionCode, Usuario.GroupCode, Usuario.GroupId, String.Join(" ", Usuario.GroupsIds), Usuario.Email, Usuario.UseEmail))
         Assert.Equal(Guid.ToString.ToUpper, Usuario.ADUserGUID)
         Assert.Equal(2, CLS_USUARIO.GetUsuaurioByLogin_("u2").ID)
         Assert.Equal(2, CLS_USUARIO.GetUserByName_("Nombre U2").ID)
@@ -160,26 +164,12 @@ Public Class UsuarioTests
         Base.NuevoUsuario("U1")
         Dim Usuario = CLS_USUARIO.GetUsuaurioByIniciales_("U1")
 
-        Assert.Equal(99, BaseDePrueba.Campo(Usuario, "m_NIVEL"))
-        Assert.Equal(3, BaseDePrueba.Campo(Usuario, "m_DIAINI"))
-        Assert.Equal(20, BaseDePrueba.Campo(Usuario, "m_DIAFIN"))
-        Assert.Equal(New TimeSpan(6, 0, 0), CDate(BaseDePrueba.Campo(Usuario, "m_HORAINI")).TimeOfDay)
-        Assert.Equal(New TimeSpan(17, 0, 0), CDate(BaseDePrueba.Campo(Usuario, "m_HORAFIN")).TimeOfDay)
-        Assert.Equal("**    *", BaseDePrueba.Campo(Usuario, "m_DIAS"))
-        Assert.Equal({True, True, False, False, False, False, True}, {"m_LUNES", "m_MARTES", "m_MIERCOLES", "m_JUEVES", "m_VIERNES", "m_SABADO", "m_DOMINGO"}.Select(Function(c) CBool(BaseDePrueba.Campo(Usuario, c))))
+        Assert.Equal("99 3 20 06:00 17:00 **    *", String.Join(" ", Usuario.Nivel, Usuario.DiaIni, Usuario.DiaFin, Usuario.HoraIni.ToString("HH:mm"), Usuario.HoraFin.ToString("HH:mm"), Usuario.Dias))
+        Assert.Equal({True, True, False, False, False, False, True}, {Usuario.Lunes, Usuario.Martes, Usuario.Miercoles, Usuario.Jueves, Usuario.Viernes, Usuario.Sabado, Usuario.Domingo})
 
         ' Level 1 in any of the three gives level 1.
         Base.NuevoUsuario("U2", Puesto:=1)
-        Assert.Equal(1, BaseDePrueba.Campo(CLS_USUARIO.GetUsuaurioByIniciales_("U2"), "m_NIVEL"))
-    End Sub
-
-    <Fact>
-    Public Sub GetUsuario_LoadsThePermissionsOfTheConfiguredSystem()
-        Base.NuevoUsuario("U1")
-
-        Assert.Equal({"G VENTAS", "P VEN", "U U1"}, BaseDePrueba.Permisos(CLS_USUARIO.GetUsuaurioByIniciales_("U1")))
-        CONFIG.CLAVE_SISTEMA = "OTRO"
-        Assert.Equal({"U U1 OTRO"}, BaseDePrueba.Permisos(CLS_USUARIO.GetUsuaurioByIniciales_("U1")))
+        Assert.Equal(1, CLS_USUARIO.GetUsuaurioByIniciales_("U2").Nivel)
     End Sub
 
     <Fact>

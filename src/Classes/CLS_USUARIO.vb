@@ -256,7 +256,7 @@ Namespace Classes
                         "DELETE dbREL_GROUP_USER where USER_ID=" & Identity & ";" &
                         "INSERT INTO dbRel_GROUP_USER (GROUP_ID,USER_ID,STATUS,CREATE_DATE,CREATE_USER) VALUES "
                     Dim _recInsert As String = String.Empty
-                    If GroupsIds IsNot Nothing Then
+                    If GroupsIds.Count > 0 Then
                         GroupsIds.ForEach(Sub(Id As Integer)
                                               _recInsert &= "(" & Id & "," & Identity & ",0,getDate(),'" & gUsuario.ID & "'),"
                                           End Sub)
@@ -649,6 +649,7 @@ Namespace Classes
                                 '2017-12-26 Agrega condiciones para cuando el dato es null.
                                 .m_CODIGO = IIf(IsDBNull(rUsuarios("CODIGO")), "", rUsuarios("CODIGO"))
                                 .m_PUESTO = rUsuarios("PUESTO")
+                                .m_IdJefe = rUsuarios("IDJEFE")
                                 'NO COLOCAR MENOS DE 2 DECIMALES PARA EL nIVEL YA QUE HAY 3 NIVELES MAYORESD DE 9
                                 .m_NIVEL = rUsuarios("NIVEL")
                                 'PODRIA PENSARSE QUE EL NIVEL MEJOR BAJO ES EL QUE MENOR NUMERO TENGA PERO CON LA CONDICION QUE TENGA MAS PERMISOS
