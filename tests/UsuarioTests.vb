@@ -155,6 +155,12 @@ Public Class UsuarioTests
         Assert.Equal(2, CLS_USUARIO.GetLastUser().ID)
         Assert.Equal(2, CLS_USUARIO.GetUsuarioByActiveDirectoryGUID_(Guid).ID)
         Assert.Null(CLS_USUARIO.GetUsuaurioByIniciales_("XX"))
+
+        ' A load that fails, here on the permissions' systems, throws instead of passing for a missing user.
+        DataAccess.SqlHelper.ExecuteNonQuery("DROP TABLE dbTABSIS", Base.Conexion)
+        Assert.Throws(Of Exception)(Function() CLS_USUARIO.GetUsuaurioByIniciales_("U2"))
+        Assert.Throws(Of Exception)(Function() CLS_USUARIO.GetUsuaurioByLogin_("u2"))
+        Assert.Throws(Of Exception)(Function() CLS_USUARIO.GetUsuarioByActiveDirectoryGUID_(Guid))
     End Sub
 
     <Fact>

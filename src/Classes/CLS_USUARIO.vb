@@ -540,7 +540,8 @@ Namespace Classes
             Try
                 sqlQry = ("SELECT a.*,b.GROUP_ID,c.CVEPUESS,d.GROUP_NAME, c.NIVEL as NIVEL2, c.DIAINI as DIAINI2, c.DIAFIN as DIAFIN2, c.HORAINI as HORAINI2, c.HORAFIN as HORAFIN2, c.DIAS as DIAS2, d.NIVEL as NIVEL3, d.DIAINI as DIAINI3, d.DIAFIN as DIAFIN3, d.HORAINI as HORAINI3, d.HORAFIN as HORAFIN3, d.DIAS as DIAS3 FROM dbTABPASS a FULL OUTER JOIN dbREL_GROUP_USER b ON a.id=b.user_id INNER JOIN dbTABPUESS c ON a.puesto=c.id INNER JOIN dbGROUPS d ON b.GROUP_ID=d.id WHERE a.LOGIN='" & SqlText(cLOGIN) & "';")
                 User = GetUsuario_(sqlQry)
-            Catch
+            Catch e As Exception
+                Throw New Exception("Error 102:" & e.Message)
             Finally
 
             End Try
@@ -905,6 +906,7 @@ Namespace Classes
 
                 End If
             Catch
+                Throw
 
             Finally
 
@@ -1007,7 +1009,8 @@ Namespace Classes
             Try
                 sqlQry = ("SELECT a.*,b.GROUP_ID,c.CVEPUESS,d.GROUP_NAME, c.NIVEL as NIVEL2, c.DIAINI as DIAINI2, c.DIAFIN as DIAFIN2, c.HORAINI as HORAINI2, c.HORAFIN as HORAFIN2, c.DIAS as DIAS2, d.NIVEL as NIVEL3, d.DIAINI as DIAINI3, d.DIAFIN as DIAFIN3, d.HORAINI as HORAINI3, d.HORAFIN as HORAFIN3, d.DIAS as DIAS3 FROM dbTABPASS a FULL OUTER JOIN dbREL_GROUP_USER b ON a.id=b.user_id INNER JOIN dbTABPUESS c ON a.puesto=c.id INNER JOIN dbGROUPS d ON b.GROUP_ID=d.id WHERE a.ADUSERGUID='" & SqlText(Funciones.Codifica_(UserGUID.ToString.ToUpper)) & "';")
                 User = GetUsuario_(sqlQry)
-            Catch
+            Catch e As Exception
+                Throw New Exception("Error 102:" & e.Message)
             Finally
 
             End Try

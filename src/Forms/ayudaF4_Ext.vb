@@ -282,7 +282,7 @@ Public Class ayudaF4_Ext
                     If Not (String.IsNullOrWhiteSpace(KeyItem)) Then
                         ' The key is trimmed and single quotes are doubled, so O'Brien is searched
                         ' as O''Brien.
-                        Dim qRows As DataRow() = m_DataSource.Select($"{m_KeyField}='{KeyItem.Trim.Replace("'", "''")}'")
+                        Dim qRows As DataRow() = m_DataSource.Select($"[{m_KeyField}]='{KeyItem.Trim.Replace("'", "''")}'")
                         For Each qRow In qRows
                             ' Maps the row's position in the DataTable to the grid's row handle
                             ' before selecting it.
