@@ -81,8 +81,7 @@ Public Class ayudaF4_Ext
                 Dim selIdx As New List(Of Integer)
                 ' Group rows are skipped so that only data row handles are counted as selected.
                 For Each idx In DataGridView.GetSelectedRows
-                    Dim value As String = CStr(idx)
-                    If (Not DataGridView.IsGroupRow(CInt(value))) Then selIdx.Add(CInt(value))
+                    If (Not DataGridView.IsGroupRow(idx)) Then selIdx.Add(idx)
                 Next
                 ' Debe existir al menos una fila seleccionada
                 If Not (selIdx.Count > 0) Then
@@ -286,8 +285,8 @@ Public Class ayudaF4_Ext
                         For Each qRow In qRows
                             ' Maps the row's position in the DataTable to the grid's row handle
                             ' before selecting it.
-                            Dim rowView As Integer = DataGridView.GetRowHandle(m_DataSource.Rows.IndexOf(qRow))
-                            DataGridView.SelectRow(rowView)
+                            Dim rowHandle As Integer = DataGridView.GetRowHandle(m_DataSource.Rows.IndexOf(qRow))
+                            DataGridView.SelectRow(rowHandle)
                         Next
                     End If
                 Next
@@ -318,7 +317,7 @@ Public Class ayudaF4_Ext
                                 Dim vDate As Date = CDate(kFilter.Value)
                                 ' A date D matches from midnight of D up to, but not including,
                                 ' midnight of the following day.
-                                strCriteria = $"[{column.FieldName}] >= #{vDate.ToString("yyyy-MM-dd")}# And [{column.FieldName}] < #{vDate.AddDays(1D).ToString("yyyy-MM-dd")}#"
+                                strCriteria = $"[{column.FieldName}] >= #{vDate.ToString("yyyy-MM-dd")}# And [{column.FieldName}] < #{vDate.AddDays(1).ToString("yyyy-MM-dd")}#"
                             Catch
                             End Try
                         Else
