@@ -497,7 +497,7 @@ Namespace Classes
             Return UserFields.FindIndex(Function(x As String) x.Equals(FieldName, StringComparison.OrdinalIgnoreCase)) <> -1
         End Function
         Public Function GetUserDataBaseFields(ByVal PassConnectionString As String) As List(Of String)
-            Dim sqlQry As String = String.Format("select COLUMN_NAME from information_schema.columns where TABLE_NAME = 'dbTABPASS'")
+            Dim sqlQry As String = "select COLUMN_NAME from information_schema.columns where TABLE_NAME = 'dbTABPASS'"
             Dim dtFields As DataTable = SqlHelper.ExecuteDatatable(sqlQry, PassConnectionString)
             Dim UserFields As New List(Of String)
 
